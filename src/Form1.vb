@@ -330,7 +330,7 @@ Public Class Form1
         For i = 0 To FileSys.GetUpperBound(0)
             ' The base archives are never listed. Button18 always writes patch1.bfs itself.
             If FileSys(i).Name <> "patch1.bfs" And FileSys(i).Name <> "fo2a.bfs" And FileSys(i).Name <> "fo2b.bfs" And FileSys(i).Name <> "fo2c.bfs" Then
-                CheckedListBox1.Items.Add(FileSys(i))
+                CheckedListBox1.Items.Add(FileSys(i).Name)
             End If
         Next
 
@@ -654,7 +654,6 @@ Public Class Form1
             Do Until PatchFileStroka = ""
                 For b = 0 To CheckedListBox1.Items.Count - 1
                     If CheckedListBox1.GetItemText(CheckedListBox1.Items(b)) = PatchFileStroka Then
-                        TextBox1.Text = CheckedListBox1.Items.Count - 1
                         CheckedListBox1.SetItemChecked(b, True)
                     End If
                 Next
