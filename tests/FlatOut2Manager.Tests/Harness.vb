@@ -125,8 +125,4 @@ Public Class Peer
                      End Function)
         Return Received.Contains(text)
     End Function
-
-    Public Sub Close()
-        Client.Close()
-    End Sub
 End Class
