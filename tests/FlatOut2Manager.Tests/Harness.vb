@@ -1,5 +1,3 @@
-Imports System.Collections.Generic
-Imports System.Diagnostics
 Imports System.Net.Sockets
 Imports System.Text
 
@@ -70,7 +68,6 @@ Public Class Harness
     End Sub
 
     Public Shared Sub Write(ByVal name As String, ByVal text As String)
-        Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(Folder, name)))
         File.WriteAllText(Path.Combine(Folder, name), text)
     End Sub
 
