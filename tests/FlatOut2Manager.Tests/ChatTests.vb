@@ -4,7 +4,8 @@ Public Class ChatTests
     Implements IDisposable
     Private ReadOnly H As New Harness
 
-    ' No balloons here (the window starts minimized): the tray test has them.
+    ' No balloons: the window starts minimized, and a balloon that the chat's read thread opens can
+    ' outlive the test.
     Public Sub New()
         Settings1.Default.Sleep = True
     End Sub
@@ -15,8 +16,7 @@ Public Class ChatTests
     End Function
 
     Private Shared Function Offline(ByVal f As Form1) As Boolean
-        Harness.Pump(Function() Not f.Button32.Enabled AndAlso f.Label21.Text = "Offline")
-        Return Not f.Button32.Enabled AndAlso f.Label21.Text = "Offline"
+        Return Harness.Pump(Function() Not f.Button32.Enabled AndAlso f.Label21.Text = "Offline")
     End Function
 
     <Fact>

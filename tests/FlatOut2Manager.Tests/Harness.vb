@@ -59,13 +59,15 @@ Public Class Harness
         Start()
     End Sub
 
-    Public Shared Sub Pump(ByVal done As Func(Of Boolean), Optional ByVal seconds As Double = 10)
+    ' Handles the window's messages until done or the time is up, and tells whether it is done.
+    Public Shared Function Pump(ByVal done As Func(Of Boolean), Optional ByVal seconds As Double = 10) As Boolean
         Dim limit As Date = Date.Now.AddSeconds(seconds)
         Do Until done() OrElse Date.Now > limit
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         Loop
-    End Sub
+        Return done()
+    End Function
 
     Public Shared Sub Write(ByVal name As String, ByVal text As String)
         File.WriteAllText(Path.Combine(Folder, name), text)
@@ -112,14 +114,13 @@ Public Class Peer
 
     ' Pumps the window's messages until what this client received holds the text.
     Public Function WaitFor(ByVal text As String) As Boolean
-        Harness.Pump(Function()
-                         Do While Client.Available > 0
-                             Dim buffer(Client.Available - 1) As Byte
-                             Client.GetStream().Read(buffer, 0, buffer.Length)
-                             Received &= Encoding.UTF8.GetString(buffer)
-                         Loop
-                         Return Received.Contains(text)
-                     End Function)
-        Return Received.Contains(text)
+        Return Harness.Pump(Function()
+                                Do While Client.Available > 0
+                                    Dim buffer(Client.Available - 1) As Byte
+                                    Client.GetStream().Read(buffer, 0, buffer.Length)
+                                    Received &= Encoding.UTF8.GetString(buffer)
+                                Loop
+                                Return Received.Contains(text)
+                            End Function)
     End Function
 End Class
