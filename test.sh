@@ -3,7 +3,7 @@
 # under Mono on a virtual display.
 set -euo pipefail
 cd "$(dirname "$0")"
-packages="mono-runtime libmono-system-windows-forms4.0-cil mono-devel libmono-system-xml-linq4.0-cil xvfb xauth"
+packages="mono-runtime libmono-system-windows-forms4.0-cil mono-devel libmono-system-xml-linq4.0-cil xvfb xauth xdotool"
 if ! dpkg -s $packages > /dev/null 2>&1; then
     sudo=$([ "$(id -u)" = 0 ] || echo sudo)
     $sudo apt-get update

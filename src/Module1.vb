@@ -5,8 +5,21 @@ Module Module1
     Public PlayerIP As String
     Public ChartIP As String
 
+    ' Kept open for the program's life: its lock on the first byte tells other copies that this
+    ' one runs.
+    Private Running As IO.FileStream
+
     ' True when another copy of this program is already running.
     Public Function IsAlreadyRunning() As Boolean
-        Return Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName).Length > 1
+        If Running IsNot Nothing Then Return False
+        Dim lockFile As New IO.FileStream(IO.Path.Combine(IO.Path.GetTempPath, "FlatOut2_Manager.lock"), IO.FileMode.OpenOrCreate, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
+        Try
+            lockFile.Lock(0, 1)
+        Catch ex As IO.IOException
+            lockFile.Close()
+            Return True
+        End Try
+        Running = lockFile
+        Return False
     End Function
 End Module

@@ -24,6 +24,29 @@ Public Class StartTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ASecondCopyEndsWithItsMessage()
+        H.Start()
+        ' Without the game beside it, a copy that missed the first one would end at "Ошибка",
+        ' before its chat connects.
+        Dim game As String = Path.Combine(Harness.Folder, "FlatOut2.exe")
+        File.Move(game, game & ".away")
+        Dim copy As Process = Process.Start(New ProcessStartInfo("mono", "FlatOut2_Manager.exe") With {.WorkingDirectory = Harness.Folder, .UseShellExecute = False})
+        ' Its message is "Повторенье - мать ученья!!!"; Mono stores the window's name for xdotool
+        ' as Latin-1, so the search takes its ASCII end.
+        Dim search As Process = Nothing
+        Try
+            search = Process.Start(New ProcessStartInfo("xdotool", "search --sync --name !!!$") With {.UseShellExecute = False})
+            Assert.True(search.WaitForExit(30000))
+            Assert.Equal(0, search.ExitCode)
+        Finally
+            If search IsNot Nothing AndAlso Not search.HasExited Then search.Kill()
+            copy.Kill()
+            copy.WaitForExit()
+            File.Move(game & ".away", game)
+        End Try
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         H.Dispose()
     End Sub
