@@ -54,12 +54,14 @@ Public Class ChatTests
 
     <Fact>
     Public Sub ATakenNickIsRefusedAndServerLinesAreShown()
+        ' The server starts after the form, so the REFUSE comes with Timer2's reconnect and not
+        ' while Show lays out the text boxes that the chat's read thread changes.
+        Dim f As Form1 = H.Start()
         H.StartChat()
         Dim peer As New Peer
         peer.Send("CONNECT|" & Net.Dns.GetHostName)
         Assert.True(peer.WaitFor("JOIN"))
-        Dim f As Form1 = H.Start()
-        Harness.Pump(Function() f.ListBox3.Items.Count = 2)
+        Harness.Pump(Function() f.ListBox3.Items.Count = 2, 15)
         Assert.Equal(Net.Dns.GetHostName & "Ж", f.TextBox7.Text)
         Assert.Contains(Net.Dns.GetHostName & "Ж", f.ListBox3.Items.Cast(Of String))
         Assert.True(Online(f))

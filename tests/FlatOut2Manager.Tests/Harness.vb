@@ -97,6 +97,8 @@ Public Class Harness
             open.Close()
         Next
         Pump(Function() False, 0.3)
+        ' A form whose Show failed is not among the open forms; disposed, the next start gets a new one.
+        If Form IsNot Nothing Then Form.Dispose()
         Closer.Dispose()
         StopChat()
     End Sub
