@@ -125,10 +125,11 @@ Public Class Form1
             TextBox13.Enabled = True
             PlayerIP = TextBox13.Text
         Else
-            ' Without a manual IP, this is the first address the resolver returns for the local
-            ' host name. PlayerIP is set only here, so later edits to TextBox13 reach the host
-            ' command only after a restart.
-            PlayerIP = Dns.GetHostEntry(Dns.GetHostName).AddressList(0).ToString
+            ' Without a manual IP, this is the first IPv4 address the resolver returns for the local
+            ' host name (its first address when it has no IPv4 one). PlayerIP is set only here, so
+            ' later edits to TextBox13 reach the host command only after a restart.
+            Dim HostAddresses() As IPAddress = Dns.GetHostEntry(Dns.GetHostName).AddressList
+            PlayerIP = If(Array.Find(HostAddresses, Function(a) a.AddressFamily = AddressFamily.InterNetwork), HostAddresses(0)).ToString
         End If
 
         'автоматическая запись ярлыка в реестр
@@ -210,6 +211,7 @@ Public Class Form1
             ' names do not run together.
             ComboBox1.Items.Add("2" & " " & TextBox14.Text)
             TextBox14.Text = ""
+            sr.Close()
         End If
 
         If File.Exists(Savegame3) Then
@@ -227,6 +229,7 @@ Public Class Form1
             Next a1
             ComboBox1.Items.Add("3" & " " & TextBox14.Text)
             TextBox14.Text = ""
+            sr.Close()
         End If
 
         If File.Exists(Savegame4) Then
@@ -244,6 +247,7 @@ Public Class Form1
             Next a1
             ComboBox1.Items.Add("4" & " " & TextBox14.Text)
             TextBox14.Text = ""
+            sr.Close()
         End If
 
         If File.Exists(Savegame5) Then
@@ -261,6 +265,7 @@ Public Class Form1
             Next a1
             ComboBox1.Items.Add("5" & " " & TextBox14.Text)
             TextBox14.Text = ""
+            sr.Close()
         End If
 
         If File.Exists(Savegame6) Then
@@ -278,6 +283,7 @@ Public Class Form1
             Next a1
             ComboBox1.Items.Add("6" & " " & TextBox14.Text)
             TextBox14.Text = ""
+            sr.Close()
         End If
 
         If File.Exists(Savegame7) Then
@@ -295,6 +301,7 @@ Public Class Form1
             Next a1
             ComboBox1.Items.Add("7" & " " & TextBox14.Text)
             TextBox14.Text = ""
+            sr.Close()
         End If
 
         If File.Exists(Savegame8) Then
@@ -312,6 +319,7 @@ Public Class Form1
             Next a1
             ComboBox1.Items.Add("8" & " " & TextBox14.Text)
             TextBox14.Text = ""
+            sr.Close()
         End If
 
         ' The date parts are not zero-padded, so month 3 is written as ".3.".
@@ -738,6 +746,12 @@ Public Class Form1
     End Sub
     Private Sub DoRead(ByVal ar As IAsyncResult)
         Try
+            ' The read ends on a pool thread. DoRead goes on on the window's thread, which owns the
+            ' controls and makes the other writes to the stream.
+            If Me.InvokeRequired Then
+                Me.BeginInvoke(New AsyncCallback(AddressOf DoRead), ar)
+                Exit Sub
+            End If
             Dim intCount As Integer = client.GetStream().EndRead(ar)
 
             ' A zero-byte read means the server closed the connection. The chat is marked offline
@@ -752,14 +766,18 @@ Public Class Form1
 
                 Exit Sub
             End If
-            ' Each read is taken as one whole message, and its last two bytes are dropped as the
-            ' terminator. A one-byte read gives a count of -1, which throws and lands in the Catch
-            ' below.
-            Dim strMessage As String = Encoding.UTF8.GetString(readBuffer, 0, intCount - 2)
+            ' Each message ends in CR LF. A read may hold several messages or a part of one: the text
+            ' after the last CR LF waits in readPending, and readDecoder keeps a character that the
+            ' read cuts in two.
+            Dim chars(intCount) As Char
+            readPending &= New String(chars, 0, readDecoder.GetChars(readBuffer, 0, intCount, chars, 0))
+            Dim strMessages() As String = readPending.Split(New String() {ControlChars.CrLf}, StringSplitOptions.None)
+            readPending = strMessages(strMessages.Length - 1)
+            For m As Integer = 0 To strMessages.Length - 2
+                ProcessCommands(strMessages(m))
+            Next
 
-            ProcessCommands(strMessage)
-
-            ' Reading is re-armed only after the message has been handled. The chain of reads
+            ' Reading is re-armed only after the messages have been handled. The chain of reads
             ' stops after a zero-byte read or any exception.
             client.GetStream().BeginRead(readBuffer, 0, READ_BUFFER_SIZE, AddressOf DoRead, Nothing)
 
@@ -981,7 +999,11 @@ Public Class Form1
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
 
+            ' The connection that went offline is closed before the new one takes its place.
+            If client IsNot Nothing Then client.Close()
             client = New TcpClient(ChartIP, PORT_NUM)
+            readPending = ""
+            readDecoder.Reset()
             client.GetStream().BeginRead(readBuffer, 0, READ_BUFFER_SIZE, AddressOf DoRead, Nothing)
 
             SendData("CONNECT" & "|" & Me.TextBox7.Text)
@@ -1017,6 +1039,8 @@ Public Class Form1
     Const PORT_NUM As Integer = 10000
     Dim client As TcpClient
     Dim readBuffer(READ_BUFFER_SIZE) As Byte
+    Dim readPending As String = ""
+    Dim readDecoder As Decoder = Encoding.UTF8.GetDecoder()
 
 
 End Class

@@ -4,8 +4,8 @@ Public Class ChatTests
     Implements IDisposable
     Private ReadOnly H As New Harness
 
-    ' No balloons: the window starts minimized, and a balloon that the chat's read thread opens can
-    ' outlive the test.
+    ' No balloons: the window starts minimized, and a balloon that the chat opens can outlive the
+    ' test.
     Public Sub New()
         Settings1.Default.Sleep = True
     End Sub
@@ -54,14 +54,12 @@ Public Class ChatTests
 
     <Fact>
     Public Sub ATakenNickIsRefusedAndServerLinesAreShown()
-        ' The server starts after the form, so the REFUSE comes with Timer2's reconnect and not
-        ' while Show lays out the text boxes that the chat's read thread changes.
-        Dim f As Form1 = H.Start()
         H.StartChat()
         Dim peer As New Peer
         peer.Send("CONNECT|" & Net.Dns.GetHostName)
         Assert.True(peer.WaitFor("JOIN"))
-        Harness.Pump(Function() f.ListBox3.Items.Count = 2, 15)
+        Dim f As Form1 = H.Start()
+        Harness.Pump(Function() f.ListBox3.Items.Count = 2)
         Assert.Equal(Net.Dns.GetHostName & "Ж", f.TextBox7.Text)
         Assert.Contains(Net.Dns.GetHostName & "Ж", f.ListBox3.Items.Cast(Of String))
         Assert.True(Online(f))
@@ -92,6 +90,29 @@ Public Class ChatTests
         H.StartChat()
         Harness.Pump(Function() f.Button32.Enabled, 10)
         Assert.True(Online(f))
+    End Sub
+
+    <Fact>
+    Public Sub TakesEachMessageWholeOnTheWindowsThreadHoweverTheReadsCutIt()
+        ' A server of the test's own writes two messages and a part of a third, cut inside a letter.
+        Dim server As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 10000)
+        server.Start()
+        Try
+            Dim f As Form1 = H.Start()
+            Dim threads As New List(Of Integer)
+            AddHandler f.RichTextBox1.TextChanged, Sub() threads.Add(Threading.Thread.CurrentThread.ManagedThreadId)
+            Assert.True(Harness.Pump(Function() server.Pending))
+            Dim stream As Net.Sockets.NetworkStream = server.AcceptTcpClient().GetStream()
+            Dim data() As Byte = System.Text.Encoding.UTF8.GetBytes("JOIN" & vbCrLf & "BROAD|race at nine" & vbCrLf & "BROAD|жюри" & vbCrLf)
+            stream.Write(data, 0, data.Length - 5)
+            Assert.True(Harness.Pump(Function() f.RichTextBox1.Text.Contains("ServerMessage: race at nine")))
+            Assert.Equal("Online", f.Label21.Text)
+            stream.Write(data, data.Length - 5, 5)
+            Assert.True(Harness.Pump(Function() f.RichTextBox1.Text.Contains("ServerMessage: жюри")))
+            Assert.Equal({Threading.Thread.CurrentThread.ManagedThreadId}, threads.Distinct())
+        Finally
+            server.Stop()
+        End Try
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

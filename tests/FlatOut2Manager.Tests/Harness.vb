@@ -15,15 +15,6 @@ Public Class Harness
     Private Chat As Process
     Private WithEvents Closer As New Timer With {.Interval = 100, .Enabled = True}
 
-    ' Under Mono a paint can fail in GDI+ while the chat's read thread changes a control, and with no
-    ' handler Mono prints the failure and ends the program. Such a failure is passed over; any
-    ' other is thrown on into the test.
-    Shared Sub New()
-        AddHandler Application.ThreadException, Sub(sender, e)
-                                                    If Not e.Exception.Message.Contains("GDI+") Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(e.Exception).Throw()
-                                                End Sub
-    End Sub
-
     Public Sub New()
         Captions.Clear()
         For Each setting As Configuration.SettingsProperty In Settings1.Default.Properties

@@ -22,6 +22,8 @@ Public Class JobTests
         Assert.Equal("Vasya", f.TextBox7.Text)
         Assert.Equal("Vasya", f.TextBox12.Text)
         Assert.EndsWith(", Vasya!", f.Label1.Text)
+        ' The game can write a save while the manager runs.
+        WriteSave(3, "Kolya")
     End Sub
 
     <Fact>
