@@ -39,9 +39,9 @@ Public Class Harness
         Next
     End Sub
 
-    ' Load closes the program at second 49 of a minute, so a start waits past it.
+    ' Load closes the program at second 49 of a minute, so a start waits past it, with room for a slow Show.
     Public Function Start() As Form1
-        Do While Date.Now.Second = 48 Or Date.Now.Second = 49
+        Do While Date.Now.Second >= 46 And Date.Now.Second <= 49
             Threading.Thread.Sleep(100)
         Loop
         Form = FlatOut2_client_Server.My.MyProject.Forms.Form1
