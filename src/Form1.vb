@@ -705,7 +705,7 @@ Public Class Form1
     ''' <summary>
     ''' Delete removes the selected server and rewrites the list file. Insert opens Form2.
     ''' </summary>
-    Public Sub Form1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ListBox1.KeyDown
+    Public Sub ListBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ListBox1.KeyDown
         If e.KeyData = Keys.Delete Then
             If ListBox1.SelectedIndex >= 0 Then
                 ListBox1.Items.Remove(ListBox1.Items(ListBox1.SelectedIndex))
@@ -872,7 +872,7 @@ Public Class Form1
         Me.TextBox9.Text = ""
         Me.TextBox9.Focus()
     End Sub
-    Public Sub Form1_KeyDown2(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox9.KeyDown
+    Public Sub TextBox9_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox9.KeyDown
         If e.KeyData = Keys.Enter Then
 
             ' Enter sends only while connected. Button32 itself is disabled while offline.
@@ -1014,7 +1014,7 @@ Public Class Form1
     ''' <summary>
     ''' This keeps opacity matched to the window state whenever focus is lost.
     ''' </summary>
-    Private Sub Form1_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Deactivate
+    Private Sub Form1_Deactivate(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Deactivate
         If Me.WindowState = FormWindowState.Normal Then
             Me.Opacity = 100
         Else

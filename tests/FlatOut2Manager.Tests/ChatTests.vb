@@ -35,7 +35,7 @@ Public Class ChatTests
         f.Button32.PerformClick()
         Assert.True(peer.WaitFor("CHAT|" & nick & ": [red]hi" & vbCrLf))
         f.TextBox9.Text = "again"
-        f.Form1_KeyDown2(f.TextBox9, New KeyEventArgs(Keys.Enter))
+        f.TextBox9_KeyDown(f.TextBox9, New KeyEventArgs(Keys.Enter))
         Assert.True(peer.WaitFor("CHAT|" & nick & ": [red]again" & vbCrLf))
         f.Button32.PerformClick()
         Assert.Equal(2, f.RichTextBox1.Text.Split(New String() {"You say: "}, StringSplitOptions.None).Length - 1)

@@ -25,7 +25,7 @@ Public Class ServerListTests
     <Fact>
     Public Sub InsertOpensForm2AndAnEmptyAddressAddsNothing()
         Dim f As Form1 = H.Start()
-        f.Form1_KeyDown(f.ListBox1, New KeyEventArgs(Keys.Insert))
+        f.ListBox1_KeyDown(f.ListBox1, New KeyEventArgs(Keys.Insert))
         Dim add As Form2 = Application.OpenForms.OfType(Of Form2).Single()
         add.Button1.PerformClick()
         Assert.Empty(Servers(f))
@@ -42,7 +42,7 @@ Public Class ServerListTests
         Assert.Equal({"10.0.0.1", "10.0.0.3"}, Servers(f))
         Assert.Equal({"10.0.0.1", "10.0.0.3"}, File.ReadAllLines(Baze))
         f.ListBox1.SelectedIndex = 0
-        f.Form1_KeyDown(f.ListBox1, New KeyEventArgs(Keys.Delete))
+        f.ListBox1_KeyDown(f.ListBox1, New KeyEventArgs(Keys.Delete))
         Assert.Equal({"10.0.0.3"}, Servers(f))
         Assert.Equal({"10.0.0.3"}, File.ReadAllLines(Baze))
     End Sub
