@@ -383,7 +383,7 @@ Public Class Form1
 
         ' The chat address is read once. Timer2's reconnects keep using it even if TextBox10
         ' changes later.
-        ChartIP = TextBox10.Text
+        ChatIP = TextBox10.Text
         ' The first connect runs right away rather than waiting 7 s for Timer2.
         BackgroundWorker1.RunWorkerAsync()
 
@@ -1001,7 +1001,7 @@ Public Class Form1
 
             ' The connection that went offline is closed before the new one takes its place.
             If client IsNot Nothing Then client.Close()
-            client = New TcpClient(ChartIP, PORT_NUM)
+            client = New TcpClient(ChatIP, PORT_NUM)
             readPending = ""
             readDecoder.Reset()
             client.GetStream().BeginRead(readBuffer, 0, READ_BUFFER_SIZE, AddressOf DoRead, Nothing)

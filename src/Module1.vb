@@ -3,7 +3,7 @@ Module Module1
     ' after -public_addr=, and the chat server's address.
     Public Player As String
     Public PlayerIP As String
-    Public ChartIP As String
+    Public ChatIP As String
 
     ' Kept open for the program's life: its lock on the first byte tells other copies that this
     ' one runs.
