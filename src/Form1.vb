@@ -352,7 +352,6 @@ Public Class Form1
             ' A ReadLine past the end returns Nothing, which equals "" here, so the loop ends
             ' either at end of file or at an empty line.
             Do Until PatchFileStroka = ""
-                b = 0
                 For b = 0 To CheckedListBox1.Items.Count - 1
                     If CheckedListBox1.GetItemText(CheckedListBox1.Items(b)) = PatchFileStroka Then
                         CheckedListBox1.SetItemChecked(b, True)
@@ -654,7 +653,6 @@ Public Class Form1
             PatchFileStroka = StrReaderPatchFile.ReadLine()
 
             Dim b As Short
-            b = 0
             ' All checks are cleared first, so only the entries listed in the file end up checked.
             For b = 0 To CheckedListBox1.Items.Count - 1
                 CheckedListBox1.SetItemChecked(b, False)
