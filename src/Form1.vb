@@ -363,7 +363,7 @@ Public Class Form1
         End If
 
         Dim PlayerMes As String
-        Select Case TimeOfDay.Hour.ToString
+        Select Case TimeOfDay.Hour
 
             Case Is < 8
                 PlayerMes = "Дай поспать программе, "

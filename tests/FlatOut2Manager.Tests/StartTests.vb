@@ -7,7 +7,10 @@ Public Class StartTests
         Dim f As Form1 = H.Start()
         Assert.True(f.Visible)
         Assert.Equal(0.0, f.Opacity)
-        Assert.EndsWith(", " & Net.Dns.GetHostName & "!", f.Label1.Text)
+        ' The greeting for each hour from 0 to 23, as the Case lines in Load give it.
+        Dim greetings As String() = {"Дай поспать программе, ", "Работать надо, а не в игрушки играть, ", "Чета охота погонять, ", "Пора бы кого-нибудь обогнать, ", "Плохо ездить не запретишь, "}
+        Dim greeting As String = greetings(Val("000000001111111122233344"(TimeOfDay.Hour)))
+        Assert.Equal(greeting & Net.Dns.GetHostName & "!", f.Label1.Text)
         Assert.Empty(Harness.Captions)
     End Sub
 
